@@ -32,7 +32,7 @@ Public Class Form1
                 Dim rar As String = "gfx.rar"
                 Dim info As New ProcessStartInfo
                 info.FileName = "unrar.exe"
-                info.Arguments = "x -o+ -p- " & ControlChars.Quote & rar
+                info.Arguments = "x -o+ -p- " & ControlChars.Quote & rar & ControlChars.Quote
                 Process.Start(info)
             wc2.DownloadFile("http://www.game-updates.example/version.txt", "client.txt")
             Me.Close()
@@ -61,7 +61,7 @@ Public Class Form1
             Dim rar As String = "gfx.rar"
             Dim info As New ProcessStartInfo
             info.FileName = "unrar.exe"
-            info.Arguments = "x -o+ -p- " & ControlChars.Quote & rar
+            info.Arguments = "x -o+ -p- " & ControlChars.Quote & rar & ControlChars.Quote
             Process.Start(info)
             wc2.DownloadFile("http://www.game-updates.example/version.txt", "client.txt")
             Me.Close()
