@@ -10,7 +10,12 @@ Public Class Form1
         End If
         
         Label1.Text = "Checking for updates.."
-        wc2.DownloadFile("http://www.game-updates.example/version.txt", "version.txt")
+        Try
+            wc2.DownloadFile("http://www.game-updates.example/version.txt", "version.txt")
+        Catch ex As WebException
+            Label1.Text = "Could not reach the update server!"
+            Exit Sub
+        End Try
         If My.Computer.FileSystem.FileExists("client.txt") Then
             Else
             MessageBox.Show("Your client.txt is missing! please create the file client.txt in your DALBEVEL folder.")
@@ -19,7 +24,8 @@ Public Class Form1
         End If
         Dim verText As String = My.Computer.FileSystem.ReadAllText("version.txt")
         Dim verIN As String = My.Computer.FileSystem.ReadAllText("client.txt")
-        If verText > verIN Then
+        Dim server As Version = Nothing, client As Version = Nothing
+        If If(Version.TryParse(verText, server) AndAlso Version.TryParse(verIN, client), server > client, verText > verIN) Then
             My.Computer.FileSystem.DeleteFile("version.txt")
             Dim Msg As MsgBoxResult 
             Msg = MsgBox("Updates found would you like to download them? downloads will run in the background.", MsgBoxStyle.OkCancel, "Confirmation")
@@ -33,7 +39,12 @@ Public Class Form1
                 Dim info As New ProcessStartInfo
                 info.FileName = "unrar.exe"
                 info.Arguments = "x -o+ -p- " & ControlChars.Quote & rar & ControlChars.Quote
-                Process.Start(info)
+                Dim unrar As Process = Process.Start(info)
+                unrar.WaitForExit()
+                If unrar.ExitCode <> 0 Then
+                    MessageBox.Show("Updates could not be installed! please make sure DALBEVEL is closed and try again.", "Error")
+                    Exit Sub
+                End If
             wc2.DownloadFile("http://www.game-updates.example/version.txt", "client.txt")
             Me.Close()
             Exit Sub
@@ -55,14 +66,24 @@ Public Class Form1
 
     Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         Label1.Text = "Downloading updates!"
-        wc.DownloadFile("http://www.game-updates.example/gfx.rar", "gfx.rar")
+        Try
+            wc.DownloadFile("http://www.game-updates.example/gfx.rar", "gfx.rar")
+        Catch ex As WebException
+            Label1.Text = "Could not reach the update server!"
+            Exit Sub
+        End Try
         If My.Computer.FileSystem.FileExists("unrar.exe") Then
             MessageBox.Show("Press ok to install updates, Please make sure DALBEVEL is closed.", "Confirmation")
             Dim rar As String = "gfx.rar"
             Dim info As New ProcessStartInfo
             info.FileName = "unrar.exe"
             info.Arguments = "x -o+ -p- " & ControlChars.Quote & rar & ControlChars.Quote
-            Process.Start(info)
+            Dim unrar As Process = Process.Start(info)
+            unrar.WaitForExit()
+            If unrar.ExitCode <> 0 Then
+                MessageBox.Show("Updates could not be installed! please make sure DALBEVEL is closed and try again.", "Error")
+                Exit Sub
+            End If
             wc2.DownloadFile("http://www.game-updates.example/version.txt", "client.txt")
             Me.Close()
             Exit Sub

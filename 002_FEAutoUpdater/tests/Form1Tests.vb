@@ -19,10 +19,6 @@ Public Class Form1Tests
     End Sub
 
     Private Sub AssertInstalled()
-        For i = 1 To 200
-            If File.Exists("changes.txt") AndAlso File.Exists("gfx/tiles.txt") AndAlso File.ReadAllText("gfx/tiles.txt") = "tiles of update 1.1" & vbLf Then Exit For
-            Thread.Sleep(100)
-        Next
         Assert.Equal("update 1.1: new tiles" & vbLf, File.ReadAllText("changes.txt"))
         Assert.Equal("tiles of update 1.1" & vbLf, File.ReadAllText("gfx/tiles.txt"))
         Assert.Equal(site.Version, File.ReadAllText("client.txt"))
@@ -41,13 +37,35 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub Check_with_a_current_client_finds_no_updates()
-        File.WriteAllText("client.txt", site.Version)
+        File.WriteAllText("client.txt", site.Version.Trim())
         Dim run As New UpdaterRun()
         Dim form = run.WaitForLabel("No updates found!")
         Assert.False(File.Exists("version.txt"))
         form.BeginInvoke(New Action(AddressOf form.Close))
         Assert.True(run.Ended())
         Assert.Empty(run.Captions)
+    End Sub
+
+    <Fact>
+    Public Sub Check_and_Update_Again_with_the_site_unreachable_tell_and_change_nothing()
+        File.WriteAllText("client.txt", "1.0" & vbLf)
+        Dim proxy = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://127.0.0.1:1/")
+        Try
+            Dim run As New UpdaterRun()
+            Dim form = run.WaitForLabel("Could not reach the update server!")
+            form.BeginInvoke(New Action(AddressOf CType(form.Controls("Button1"), Button).PerformClick))
+            Dim label As String = Nothing
+            form.BeginInvoke(New Action(Sub() label = form.Controls("Label1").Text))
+            form.BeginInvoke(New Action(AddressOf form.Close))
+            Assert.True(run.Ended())
+            Assert.Empty(run.Captions)
+            Assert.Equal("Could not reach the update server!", label)
+        Finally
+            Net.WebRequest.DefaultWebProxy = proxy
+        End Try
+        Assert.False(File.Exists("gfx.rar"))
+        Assert.Equal("1.0" & vbLf, File.ReadAllText("client.txt"))
     End Sub
 
     <Fact>
@@ -75,6 +93,21 @@ Public Class Form1Tests
         Assert.True(run.Ended())
         Assert.Equal({"Confirmation"}, run.Captions)
         AssertInstalled()
+    End Sub
+
+    <Fact>
+    Public Sub Update_that_fails_to_extract_tells_and_keeps_the_old_version_both_ways()
+        File.WriteAllText("client.txt", "1.0" & vbLf)
+        File.WriteAllText("gfx", "a file where the archive has a folder")
+        Dim run As New UpdaterRun("OK", "OK", "OK", "OK", "OK")
+        Dim form = run.WaitForLabel("Downloading updates!", 3)
+        Assert.Equal("1.0" & vbLf, File.ReadAllText("client.txt"))
+        form.BeginInvoke(New Action(AddressOf CType(form.Controls("Button1"), Button).PerformClick))
+        form = run.WaitForLabel("Downloading updates!", 5)
+        form.BeginInvoke(New Action(AddressOf form.Close))
+        Assert.True(run.Ended())
+        Assert.Equal({"Confirmation", "Confirmation", "Error", "Confirmation", "Error"}, run.Captions)
+        Assert.Equal("1.0" & vbLf, File.ReadAllText("client.txt"))
     End Sub
 
     <Fact>
