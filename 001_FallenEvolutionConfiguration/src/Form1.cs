@@ -17,8 +17,7 @@ namespace Fallen_Evolution_Configuration
             {
                 // Each element is cast to string by the foreach below, so a non-string element
                 // would throw InvalidCastException.
-                object[] ArrayVer = Settings.Default.cmbIP.ToArray();
-                foreach (string str in ArrayVer)
+                foreach (string str in Settings.Default.cmbIP)
                 {
                     if (!(cmbIP.Items.Contains(str)))
                         cmbIP.Items.Add(str);
@@ -65,8 +64,7 @@ namespace Fallen_Evolution_Configuration
             }
             // This copies every item, including the designer defaults. The constructor's Contains
             // check stops them doubling on the next start.
-            ArrayList MyArray = new ArrayList(cmbIP.Items);
-            Settings.Default.cmbIP = MyArray;
+            Settings.Default.cmbIP = new ArrayList(cmbIP.Items);
             Settings.Default.Save();
         }
 
